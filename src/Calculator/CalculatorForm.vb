@@ -425,12 +425,12 @@ Public Class CalculatorForm
     End Sub
 
     Private Sub AboutMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutMenuItem.Click
-        Form2.Show()
-        Form2.TabControl1.SelectedIndex = 4
+        OptionsForm.Show()
+        OptionsForm.MainTabs.SelectedIndex = 4
     End Sub
 
     Private Sub OptionsMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptionsMenuItem.Click
-        Form2.Show()
+        OptionsForm.Show()
     End Sub
 
     Private Sub EditCopyMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditCopyMenuItem.Click

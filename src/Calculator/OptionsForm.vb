@@ -29,22 +29,22 @@ Public Class OptionsForm
     ''' </summary>
     Sub ApplySettings()
         If KeepOnTopCheck.CheckState = CheckState.Checked Then
-            Form1.TopMost = True
+            CalculatorForm.TopMost = True
             Me.TopMost = True
         Else
-            Form1.TopMost = False
+            CalculatorForm.TopMost = False
             Me.TopMost = False
         End If
         If TrayIconCheck.CheckState = CheckState.Checked Then
-            Form1.NotifyIcon1.Visible = True
+            CalculatorForm.TrayIcon.Visible = True
         Else
-            Form1.NotifyIcon1.Visible = False
+            CalculatorForm.TrayIcon.Visible = False
         End If
-        Form1.TextBox1.ForeColor = TextColorSwatch.BackColor
-        Form1.TextBox1.BackColor = BackColorSwatch.BackColor
+        CalculatorForm.DisplayTextBox.ForeColor = TextColorSwatch.BackColor
+        CalculatorForm.DisplayTextBox.BackColor = BackColorSwatch.BackColor
         ' Stays Nothing until a font is picked, so the main window keeps its current font.
         If selfont IsNot Nothing Then
-            Form1.TextBox1.Font = selfont
+            CalculatorForm.DisplayTextBox.Font = selfont
         End If
     End Sub
     ''' <summary>
@@ -64,9 +64,9 @@ Public Class OptionsForm
         End If
         str = str & "Textcolor:" & TextColorSwatch.BackColor.ToString & vbCrLf
         str = str & "Backgroundcolor:" & BackColorSwatch.BackColor.ToString & vbCrLf
-        str = str & "Font:" & Form1.TextBox1.Font.ToString & vbCrLf
+        str = str & "Font:" & CalculatorForm.DisplayTextBox.Font.ToString & vbCrLf
         ' Last entry, written without a trailing line break.
-        str = str & "Fontstyle:" & Form1.TextBox1.Font.Style
+        str = str & "Fontstyle:" & CalculatorForm.DisplayTextBox.Font.Style
         t.WriteSettings(str)
     End Sub
     ''' <summary>
@@ -75,18 +75,18 @@ Public Class OptionsForm
     ''' </summary>
     Sub LoadSettings()
         Dim t As New IniSettings
-        If Form1.TopMost = True Then
+        If CalculatorForm.TopMost = True Then
             KeepOnTopCheck.CheckState = CheckState.Checked
         End If
         If t.ContainsSetting("MinTray") = True Then
             MinimizeToTrayCheck.CheckState = CheckState.Checked
         End If
-        If Form1.NotifyIcon1.Visible = True Then
+        If CalculatorForm.TrayIcon.Visible = True Then
             TrayIconCheck.CheckState = CheckState.Checked
         End If
-        TextColorSwatch.BackColor = Form1.TextBox1.ForeColor
-        BackColorSwatch.BackColor = Form1.TextBox1.BackColor
-        FontLabel.Text = "Font: " & Form1.TextBox1.Font.Name.ToString
+        TextColorSwatch.BackColor = CalculatorForm.DisplayTextBox.ForeColor
+        BackColorSwatch.BackColor = CalculatorForm.DisplayTextBox.BackColor
+        FontLabel.Text = "Font: " & CalculatorForm.DisplayTextBox.Font.Name.ToString
     End Sub
 
     Private Sub BackColorSwatch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BackColorSwatch.Click
@@ -104,7 +104,7 @@ Public Class OptionsForm
 
     Private Sub FontLabel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FontLabel.Click
         ' Preset so that a cancelled dialog gives back the current font.
-        FontDialog.Font = Form1.TextBox1.Font
+        FontDialog.Font = CalculatorForm.DisplayTextBox.Font
         FontDialog.ShowDialog()
         selfont = FontDialog.Font
         FontLabel.Text = "Font: " & FontDialog.Font.Name.ToString
@@ -115,28 +115,28 @@ Public Class OptionsForm
     ''' </summary>
     Private Sub DefaultFontButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DefaultFontButton.Click
         Dim defaultFont As New System.Drawing.Font("Microsoft Sans Serif", 8.25, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Form1.TextBox1.Font = defaultFont
-        FontLabel.Text = "Font: " & Form1.TextBox1.Font.Name.ToString
+        CalculatorForm.DisplayTextBox.Font = defaultFont
+        FontLabel.Text = "Font: " & CalculatorForm.DisplayTextBox.Font.Name.ToString
     End Sub
 
     Private Sub DefaultColorsButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DefaultColorsButton.Click
         TextColorSwatch.BackColor = Color.Black
         BackColorSwatch.BackColor = Color.White
-        Form1.TextBox1.ForeColor = Color.Black
-        Form1.TextBox1.BackColor = Color.White
+        CalculatorForm.DisplayTextBox.ForeColor = Color.Black
+        CalculatorForm.DisplayTextBox.BackColor = Color.White
     End Sub
 
     Private Sub DefaultSizeButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DefaultSizeButton.Click
         ' Sets the main window to 255 wide by 263 high; the strings are converted to Integer.
-        Form1.Height = "263"
-        Form1.Width = "255"
+        CalculatorForm.Height = "263"
+        CalculatorForm.Width = "255"
     End Sub
 
     Private Sub CenterScreenButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CenterScreenButton.Click
         ' Uses the primary screen only. Example: a 1040-high working area with a 263-high form
         ' gives a top of 388.5, which is rounded to an Integer.
-        Form1.Top = (Screen.PrimaryScreen.WorkingArea.Height - Form1.Height) / 2
-        Form1.Left = (Screen.PrimaryScreen.WorkingArea.Width - Form1.Width) / 2
+        CalculatorForm.Top = (Screen.PrimaryScreen.WorkingArea.Height - CalculatorForm.Height) / 2
+        CalculatorForm.Left = (Screen.PrimaryScreen.WorkingArea.Width - CalculatorForm.Width) / 2
     End Sub
 End Class
 End Namespace
