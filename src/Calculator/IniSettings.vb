@@ -43,14 +43,14 @@ Public Class IniSettings
             Dim endindexcolor As Integer = main.IndexOf("]")
 
             ' Colours are written either as a name such as "White", read with FromName, or as
-            ' "A=255, R=010, G=020, B=030".
+            ' "A=255, R=0, G=128, B=255".
             color = main.Substring(startindexcolor, endindexcolor - startindexcolor)
             If color.IndexOf("=") >= 0 Then
-                ' The fixed offsets 2, 9, 16 and 23 need every channel padded to three digits.
-                Dim Alpha As Integer = CInt(color.Substring(2, 3))
-                Dim Red As Integer = CInt(color.Substring(9, 3))
-                Dim Green As Integer = CInt(color.Substring(16, 3))
-                Dim Blue As Integer = CInt(color.Substring(23, 3))
+                ' Each channel is the number after "=" in its comma-separated part, of any length.
+                Dim Alpha As Integer = CInt(color.Split(","c)(0).Split("="c)(1))
+                Dim Red As Integer = CInt(color.Split(","c)(1).Split("="c)(1))
+                Dim Green As Integer = CInt(color.Split(","c)(2).Split("="c)(1))
+                Dim Blue As Integer = CInt(color.Split(","c)(3).Split("="c)(1))
 
                 Return System.Drawing.Color.FromArgb(Alpha, Red, Green, Blue)
             End If
