@@ -57,23 +57,37 @@ Public Class CalculatorTests
 
     <Fact>
     Public Sub TypedExpressionIsEvaluatedOnTheTape()
+        ' A system whose decimal separator is a comma.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
         Dim form As CalculatorForm = Calc()
         Type(form, "2+3*4")
         Press(form, Keys.Enter)
         Assert.Equal(Answer("2 + 3 * 4", "14"), form.DisplayTextBox.Text)
         Assert.Equal("", form.KeyMonitorTextBox.Text)
+        Type(form, "c1.5*3=")
+        Assert.Equal(Answer("1.5 * 3", "4.5"), form.DisplayTextBox.Text)
+        ' The default settings' "Size=8.25", rounded to a whole point size.
+        Assert.Equal(8.0F, form.DisplayTextBox.Font.Size)
     End Sub
 
     <Fact>
     Public Sub OperatorsFollowTheFixedRank()
         Dim form As CalculatorForm = Calc()
-        For Each pair As String() In {New String() {"8 / 2 * 2", "2"}, New String() {"10 - 2 + 3", "5"},
+        For Each pair As String() In {New String() {"8 / 2 * 2", "8"}, New String() {"10 - 2 + 3", "11"},
                                       New String() {"2 ^ 3 ^ 2", "64"}, New String() {"5 / 0", "0"},
                                       New String() {"1 + 20 %Of 50", "11"}}
             Dim expression As String = pair(0)
             form.EvaluateExpression(expression)
             Assert.Equal(pair(1), expression)
         Next
+        ' Each of these looped for ever; the task lets a hang fail the test.
+        Dim evaluation As Task = Task.Run(Sub()
+                                              Dim big As String = "1E+20 - 5"
+                                              form.EvaluateExpression(big)
+                                              Assert.Equal("1E+20", big)
+                                              form.EvaluateExpression("5 + 3 %")
+                                          End Sub)
+        Assert.Equal("Unknown operator", Assert.Throws(Of AggregateException)(Sub() evaluation.Wait(5000)).InnerException.Message)
     End Sub
 
     <Fact>
@@ -210,6 +224,11 @@ Public Class CalculatorTests
         form.SelectAllContextMenuItem.PerformClick()
         form.CopyContextMenuItem.PerformClick()
         Assert.Equal(Answer("3 * 3", "9") & "1", Clipboard.GetText())
+        Type(form, "+")
+        Clipboard.SetText("2")
+        form.PasteFromClipboard()
+        Assert.Equal("1 + 2", form.KeyMonitorTextBox.Text)
+        Assert.Equal(Answer("3 * 3", "9") & "1 + 2", form.DisplayTextBox.Text)
     End Sub
 
     <Fact>
@@ -337,7 +356,10 @@ Public Class OptionsTests
         Assert.Equal(Color.Black, form.DisplayTextBox.ForeColor)
         Assert.Equal(Color.White, form.DisplayTextBox.BackColor)
         Assert.Equal(Color.White, options.BackColorSwatch.BackColor)
+        ' The font that the font dialog would have returned.
+        GetType(OptionsForm).GetField("selfont", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(options, New Font(form.DisplayTextBox.Font.FontFamily, 20))
         options.DefaultFontButton.PerformClick()
+        options.ApplyButton.PerformClick()
         Assert.Equal(8.25F, form.DisplayTextBox.Font.Size)
         options.SettingsTabs.SelectedTab = options.SystemTab
         options.DefaultSizeButton.PerformClick()

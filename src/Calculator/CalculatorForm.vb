@@ -112,8 +112,8 @@ Public Class CalculatorForm
     Public Function ApplyOperator(ByRef readfile As String, ByRef secvalue As String, ByRef operand As String) As Double
         Select Case operand
             Case "^"
-                ' CDbl reads operand text with the current culture's number format. An operator
-                ' not listed returns 0.
+                ' CDbl reads operand text with the current culture, which CalculatorForm_Load sets to
+                ' the invariant one. An operator not listed returns 0.
                 Return CDbl(readfile) ^ CDbl(secvalue)
             Case "*"
                 Return CDbl(readfile) * CDbl(secvalue)
@@ -166,7 +166,7 @@ Public Class CalculatorForm
                     ' The operator needs a token on each side; at either end of the array varray(r
                     ' - 1) or varray(r + 1) throws, and the caller's Catch shows the message.
                     ' total is a String, so the Double result is written back as current-culture
-                    ' text.
+                    ' text, "." as the decimal point.
                     total = ApplyOperator(varray(r - 1), varray(r + 1), varray(r))
                     space = 1
                     If Operand = "%Of" Then
@@ -197,9 +197,10 @@ Public Class CalculatorForm
     End Function
 
     ''' <summary>
-    ''' Operators are reduced by fixed rank, not strictly left to right: every %Of, then ^, then all
-    ''' *, then all /, then all +, then all -. So 8 / 2 * 2 gives 8 / 4 = 2, and 10 - 2 + 3 gives 10
-    ''' - 5 = 5. Within one operator the leftmost goes first, so 2 ^ 3 ^ 2 is 64.
+    ''' Operators are reduced by rank: every %Of, then ^, then * and / from the left, then + and -
+    ''' from the left. So 8 / 2 * 2 gives 4 * 2 = 8, and 10 - 2 + 3 gives 8 + 3 = 11. Within one
+    ''' operator the leftmost goes first, so 2 ^ 3 ^ 2 is 64. A token that no rank knows, such as the
+    ''' % button's, raises an error instead of looping for ever.
     ''' </summary>
     Public Sub ReduceOperators(ByRef readfile As String)
         Dim returnstring As String
@@ -212,18 +213,21 @@ Public Class CalculatorForm
             ElseIf CountOccurrences(readfile, "^") > 0 Then
                 returnstring = ReplaceOperatorWithResult(readfile, "^")
                 readfile = returnstring
-            ElseIf CountOccurrences(readfile, "*") > 0 Then
+            ElseIf CountOccurrences(readfile, "*") > 0 AndAlso (CountOccurrences(readfile, "/") = 0 OrElse readfile.IndexOf("*") < readfile.IndexOf("/")) Then
                 returnstring = ReplaceOperatorWithResult(readfile, "*")
                 readfile = returnstring
             ElseIf CountOccurrences(readfile, "/") > 0 Then
                 returnstring = ReplaceOperatorWithResult(readfile, "/")
                 readfile = returnstring
-            ElseIf CountOccurrences(readfile, "+") > 0 Then
+            ' + and - are matched as " + " and " - ", so the sign of "-3" or "1E+20" is no operator.
+            ElseIf readfile.IndexOf(" + ") > 0 AndAlso (readfile.IndexOf(" - ") < 0 OrElse readfile.IndexOf(" + ") < readfile.IndexOf(" - ")) Then
                 returnstring = ReplaceOperatorWithResult(readfile, "+")
                 readfile = returnstring
-            ElseIf CountOccurrences(readfile, "-") > 0 Then
+            ElseIf readfile.IndexOf(" - ") > 0 Then
                 returnstring = ReplaceOperatorWithResult(readfile, "-")
                 readfile = returnstring
+            Else
+                Err.Raise(1, , "Unknown operator")
             End If
         End While
     End Sub
@@ -318,9 +322,9 @@ Public Class CalculatorForm
                 Me.DivideButton.PerformClick()
             Case "="c
                 Me.EqualButton.PerformClick()
-            ' Q ends the program at once through End; no closing events run.
+            ' Q ends the program as File > Exit does.
             Case "q"c, "Q"c
-                End
+                ExitApplication()
             Case "("c
                 Me.OpenParenButton.PerformClick()
             Case ")"c
@@ -438,7 +442,8 @@ Public Class CalculatorForm
     End Sub
 
     Private Sub SendToNotepadMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SendToNotepadMenuItem.Click
-        Shell("notepad", AppWinStyle.NormalFocus, False, -1)
+        ' Waits up to a second for Notepad, so that its window is up and takes the keys.
+        Shell("notepad", AppWinStyle.NormalFocus, True, 1000)
         ' SendKeys treats + ^ % ~ ( ) { } [ ] as commands, so each is wrapped in braces to be
         ' typed literally into the active window. TrimEnd drops the line break ShowResult leaves
         ' at the end.
@@ -870,6 +875,8 @@ Public Class CalculatorForm
     End Sub
 
     Private Sub CalculatorForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Numbers are typed, evaluated and saved with "." as the decimal point, whatever the system's.
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
         ApplySettings()
 
 
@@ -935,7 +942,7 @@ Public Class CalculatorForm
                     Me.KeyMonitorTextBox.Text = CStr(.GetData(DataFormats.Text))
                     Me.DisplayTextBox.Text = Me.DisplayTextBox.Text & CStr(.GetData(DataFormats.Text))
                 Else
-                    Me.KeyMonitorTextBox.Text = " " & CStr(.GetData(DataFormats.Text))
+                    Me.KeyMonitorTextBox.Text = Me.KeyMonitorTextBox.Text & CStr(.GetData(DataFormats.Text))
                     Me.DisplayTextBox.Text = Microsoft.VisualBasic.Left(Me.DisplayTextBox.Text, campare2 - dr) & Me.KeyMonitorTextBox.Text
                 End If
             End If

@@ -116,6 +116,7 @@ Public Class OptionsForm
     Private Sub DefaultFontButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DefaultFontButton.Click
         Dim defaultFont As New System.Drawing.Font("Microsoft Sans Serif", 8.25, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         CalculatorForm.DisplayTextBox.Font = defaultFont
+        selfont = Nothing
         FontLabel.Text = "Font: " & CalculatorForm.DisplayTextBox.Font.Name.ToString
     End Sub
 
