@@ -10,11 +10,10 @@ Namespace Calculator
 Public Class CalculatorForm
 
     ''' <summary>
-    ''' laststringlocaliseentered keeps the last result and lastanswerlocalisentered the last
-    ''' expression typed; both are set in ShowResult.
+    ''' The last answer and the last expression typed, both set in ShowResult.
     ''' </summary>
-    Dim laststringlocaliseentered As String
-    Dim lastanswerlocalisentered As String
+    Dim lastResult As String
+    Dim lastExpression As String
     ''' <summary>
     ''' Path of the last Save As; once set, Save writes there without asking.
     ''' </summary>
@@ -559,7 +558,7 @@ Public Class CalculatorForm
         'Clears the textboxes
         Me.KeyMonitorTextBox.Text = ""
         Me.DisplayTextBox.Text = ""
-        laststringlocaliseentered = ""
+        lastResult = ""
         Me.KeyMonitorTextBox.Focus()
 
     End Sub
@@ -693,11 +692,11 @@ Public Class CalculatorForm
         ' next expression starts a fresh line.
         Me.DisplayTextBox.AppendText(vbCrLf & "                              " & answer)
         Me.DisplayTextBox.AppendText(vbCrLf)
-        lastanswerlocalisentered = question
+        lastExpression = question
         ' Emptying the expression while the tape ends in a line break keeps tape and expression
         ' matched.
         Me.KeyMonitorTextBox.Text = ""
-        laststringlocaliseentered = answer
+        lastResult = answer
     End Sub
 
     ''' <summary>
@@ -707,26 +706,26 @@ Public Class CalculatorForm
     Public Sub RestoreLastResult(Optional ByVal draw As Boolean = False)
         If Me.KeyMonitorTextBox.Text = "" Then
             If Not draw Then
-                If laststringlocaliseentered IsNot Nothing Then
-                    Me.DisplayTextBox.AppendText(laststringlocaliseentered)
-                    Me.KeyMonitorTextBox.Text = laststringlocaliseentered
+                If lastResult IsNot Nothing Then
+                    Me.DisplayTextBox.AppendText(lastResult)
+                    Me.KeyMonitorTextBox.Text = lastResult
                 Else : Exit Sub
                 End If
             End If
         End If
         If draw = True Then
-            Me.DisplayTextBox.AppendText(laststringlocaliseentered)
-            Me.KeyMonitorTextBox.AppendText(laststringlocaliseentered)
+            Me.DisplayTextBox.AppendText(lastResult)
+            Me.KeyMonitorTextBox.AppendText(lastResult)
         End If
     End Sub
 
     Public Sub AppendLastExpression()
         If Microsoft.VisualBasic.Right(Me.KeyMonitorTextBox.Text, 1) = ")" Then
-            Me.KeyMonitorTextBox.AppendText(" * " & lastanswerlocalisentered)
-            Me.DisplayTextBox.AppendText(" * " & lastanswerlocalisentered)
+            Me.KeyMonitorTextBox.AppendText(" * " & lastExpression)
+            Me.DisplayTextBox.AppendText(" * " & lastExpression)
         Else
-            Me.KeyMonitorTextBox.AppendText(lastanswerlocalisentered)
-            Me.DisplayTextBox.AppendText(lastanswerlocalisentered)
+            Me.KeyMonitorTextBox.AppendText(lastExpression)
+            Me.DisplayTextBox.AppendText(lastExpression)
         End If
     End Sub
 
