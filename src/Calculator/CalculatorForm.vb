@@ -60,33 +60,33 @@ Public Class CalculatorForm
     End Sub
 
     ''' <summary>
-    ''' Works on readfile in place; callers read the answer from readfile, not from the return
-    ''' value. Loops while a space appears after position 0, since operators are always written with
-    ''' a space on each side.
+    ''' Works on expression in place; callers read the answer from expression, not from the
+    ''' return value. Loops while a space appears after position 0, since operators are always
+    ''' written with a space on each side.
     ''' </summary>
-    Public Function EvaluateExpression(ByRef readfile As String) As Double
-        While readfile.IndexOf(" ") > 0
-            Dim closecount, popenparaoccur, textlen, pcloseparaoccur As Integer
-            Dim newreadfile, cutstring, Ftext As String
-            popenparaoccur = CountOccurrences(readfile, "(")
-            closecount = CountOccurrences(readfile, ")")
-            If popenparaoccur > 0 Then
-                If popenparaoccur = closecount Then
+    Public Function EvaluateExpression(ByRef expression As String) As Double
+        While expression.IndexOf(" ") > 0
+            Dim closecount, opencount, innerstart, closepos As Integer
+            Dim newexpression, cutstring, fulltext As String
+            opencount = CountOccurrences(expression, "(")
+            closecount = CountOccurrences(expression, ")")
+            If opencount > 0 Then
+                If opencount = closecount Then
                     'Work from the innermost bracket outwards until no brackets are left.
-                    While popenparaoccur > 0
+                    While opencount > 0
                         ' The first ")" and the last "(" before it form an innermost pair.
                         ' Example: "2 * (3 + 4)" cuts out "3 + 4", reduces it to "7" and splices
                         ' it back without brackets as "2 * 7".
-                        Ftext = readfile
-                        pcloseparaoccur = readfile.IndexOf(")")
-                        readfile = readfile.Substring(0, pcloseparaoccur)
-                        textlen = LastIndexOfToken(readfile, "(") + 1
-                        readfile = readfile.Substring(textlen, readfile.Length - textlen)
-                        ReduceOperators(readfile)
-                        newreadfile = Microsoft.VisualBasic.Left(Ftext, textlen - 1) & readfile
-                        cutstring = Ftext.Substring(pcloseparaoccur + 1, Len(Ftext) - (pcloseparaoccur + 1))
-                        readfile = newreadfile & cutstring
-                        popenparaoccur = CountOccurrences(readfile, "(")
+                        fulltext = expression
+                        closepos = expression.IndexOf(")")
+                        expression = expression.Substring(0, closepos)
+                        innerstart = LastIndexOfToken(expression, "(") + 1
+                        expression = expression.Substring(innerstart, expression.Length - innerstart)
+                        ReduceOperators(expression)
+                        newexpression = Microsoft.VisualBasic.Left(fulltext, innerstart - 1) & expression
+                        cutstring = fulltext.Substring(closepos + 1, Len(fulltext) - (closepos + 1))
+                        expression = newexpression & cutstring
+                        opencount = CountOccurrences(expression, "(")
                     End While
                 Else
                     ' Unequal counts of "(" and ")" raise an error whose message the click
@@ -94,7 +94,7 @@ Public Class CalculatorForm
                     Err.Raise(1, , "You need matching ()")
                 End If
             Else
-                ReduceOperators(readfile)
+                ReduceOperators(expression)
             End If
         End While
     End Function
@@ -108,38 +108,38 @@ Public Class CalculatorForm
     Public Function ZeroAmount(ByRef value As String) As Double
     End Function
 
-    Public Function ApplyOperator(ByRef readfile As String, ByRef secvalue As String, ByRef operand As String) As Double
-        Select Case operand
+    Public Function ApplyOperator(ByRef leftvalue As String, ByRef rightvalue As String, ByRef operatortoken As String) As Double
+        Select Case operatortoken
             Case "^"
                 ' CDbl reads operand text with the current culture, which CalculatorForm_Load sets to
                 ' the invariant one. An operator not listed returns 0.
-                Return CDbl(readfile) ^ CDbl(secvalue)
+                Return CDbl(leftvalue) ^ CDbl(rightvalue)
             Case "*"
-                Return CDbl(readfile) * CDbl(secvalue)
+                Return CDbl(leftvalue) * CDbl(rightvalue)
             Case "/"
                 ' A zero divisor gives 0 instead of Infinity or an error.
-                If CDbl(secvalue) = 0 Then
+                If CDbl(rightvalue) = 0 Then
                     Return 0
                 Else
-                    Return CDbl(readfile) / CDbl(secvalue)
+                    Return CDbl(leftvalue) / CDbl(rightvalue)
                 End If
             Case "+"
-                Return CDbl(readfile) + CDbl(secvalue)
+                Return CDbl(leftvalue) + CDbl(rightvalue)
             Case "-"
-                Return CDbl(readfile) - CDbl(secvalue)
+                Return CDbl(leftvalue) - CDbl(rightvalue)
             ' a %Of b is a percent of b: 20 %Of 50 = (20 / 100) * 50 = 10.
             Case "%Of"
-                Return (CDbl(readfile) / 100) * CDbl(secvalue)
+                Return (CDbl(leftvalue) / 100) * CDbl(rightvalue)
         End Select
     End Function
 
     ''' <summary>
-    ''' scoppos is compared with one character at a time, so a longer search string always counts 0.
+    ''' token is compared with one character at a time, so a longer search string always counts 0.
     ''' </summary>
-    Public Function CountOccurrences(ByRef eqstring As String, ByRef scoppos As String) As Integer
+    Public Function CountOccurrences(ByRef eqstring As String, ByRef token As String) As Integer
         Dim count As Integer
-        For tchck As Integer = 0 To eqstring.Length - 1
-            If eqstring.Substring(tchck, 1) = scoppos Then
+        For index As Integer = 0 To eqstring.Length - 1
+            If eqstring.Substring(index, 1) = token Then
                 count = count + 1
             End If
         Next
@@ -147,51 +147,50 @@ Public Class CalculatorForm
     End Function
 
     ''' <summary>
-    ''' Replaces only the leftmost token equal to Operand, together with its two neighbours, by
-    ''' their result. Tokens are split on single spaces, so a sign attached to a number such as "-3"
-    ''' never matches "-". Example: "2 + 3 * 4" with "*" gives closepos 4 and lengthstr 5, so "3 *
-    ''' 4" becomes "12" and the result is "2 + 12".
+    ''' Replaces only the leftmost token equal to operatortoken, together with its two neighbours,
+    ''' by their result. Tokens are split on single spaces, so a sign attached to a number such as
+    ''' "-3" never matches "-". Example: "2 + 3 * 4" with "*" gives startpos 4 and lengthstr 5, so
+    ''' "3 * 4" becomes "12" and the result is "2 + 12".
     ''' </summary>
-    Public Function ReplaceOperatorWithResult(ByRef readfile As String, ByRef Operand As String) As String
-        Dim varray As String()
-        Dim space As Integer = 0
-        Dim lengthstr, closepos As Integer
+    Public Function ReplaceOperatorWithResult(ByRef expression As String, ByRef operatortoken As String) As String
+        Dim tokens As String()
+        Dim replaced As Integer = 0
+        Dim lengthstr, startpos As Integer
         Dim total As String = ""
-        Dim varraystring As String = readfile
-        varray = varraystring.Split(New Char() {CType(" ", Char)})
-        For r As Integer = 0 To varray.GetUpperBound(0)
-            If space = 0 Then
-                If varray(r) = Operand Then
-                    ' The operator needs a token on each side; at either end of the array varray(r
-                    ' - 1) or varray(r + 1) throws, and the caller's Catch shows the message.
+        tokens = expression.Split(New Char() {" "c})
+        For r As Integer = 0 To tokens.GetUpperBound(0)
+            If replaced = 0 Then
+                If tokens(r) = operatortoken Then
+                    ' The operator needs a token on each side; at either end of the array
+                    ' tokens(r - 1) or tokens(r + 1) throws, and the caller's Catch shows the message.
                     ' total is a String, so the Double result is written back as current-culture
                     ' text, "." as the decimal point.
-                    total = ApplyOperator(varray(r - 1), varray(r + 1), varray(r))
-                    space = 1
-                    If Operand = "%Of" Then
+                    total = ApplyOperator(tokens(r - 1), tokens(r + 1), tokens(r))
+                    replaced = 1
+                    If operatortoken = "%Of" Then
                         ' The span removed is the left operand, the right operand, two spaces and
                         ' the operator: 5 extra characters for "%Of", 3 for a one-character
                         ' operator.
-                        lengthstr = varray(r - 1).Length + varray(r + 1).Length + 5
+                        lengthstr = tokens(r - 1).Length + tokens(r + 1).Length + 5
                     Else
-                        lengthstr = varray(r - 1).Length + varray(r + 1).Length + 3
+                        lengthstr = tokens(r - 1).Length + tokens(r + 1).Length + 3
                     End If
-                    ' closepos has summed each earlier token's length plus one space; stepping
+                    ' startpos has summed each earlier token's length plus one space; stepping
                     ' back over the left operand leaves it at that operand's start.
-                    closepos = closepos - ((varray(r - 1).Length) + 1)
+                    startpos = startpos - ((tokens(r - 1).Length) + 1)
                 Else
-                    closepos = (closepos + varray(r).Length) + 1
+                    startpos = (startpos + tokens(r).Length) + 1
                 End If
             End If
         Next
-        If closepos < 0 Then
-            closepos = 0
+        If startpos < 0 Then
+            startpos = 0
         End If
-        If readfile.Length - closepos + lengthstr < 0 Then
-            closepos = 0
+        If expression.Length - startpos + lengthstr < 0 Then
+            startpos = 0
             lengthstr = 0
         End If
-        Return readfile.Substring(0, closepos) & total & readfile.Substring(closepos + lengthstr, readfile.Length - (closepos + lengthstr))
+        Return expression.Substring(0, startpos) & total & expression.Substring(startpos + lengthstr, expression.Length - (startpos + lengthstr))
 
     End Function
 
@@ -201,30 +200,23 @@ Public Class CalculatorForm
     ''' operator the leftmost goes first, so 2 ^ 3 ^ 2 is 64. A token that no rank knows, such as the
     ''' % button's, raises an error instead of looping for ever.
     ''' </summary>
-    Public Sub ReduceOperators(ByRef readfile As String)
-        Dim returnstring As String
-        While readfile.IndexOf(" ") > 0
+    Public Sub ReduceOperators(ByRef expression As String)
+        While expression.IndexOf(" ") > 0
             ' "%Of" is three characters, which CountOccurrences cannot match, so IndexOf is used;
             ' a "%Of" at index 0 is not seen.
-            If readfile.IndexOf("%Of") > 0 Then
-                returnstring = ReplaceOperatorWithResult(readfile, "%Of")
-                readfile = returnstring
-            ElseIf CountOccurrences(readfile, "^") > 0 Then
-                returnstring = ReplaceOperatorWithResult(readfile, "^")
-                readfile = returnstring
-            ElseIf CountOccurrences(readfile, "*") > 0 AndAlso (CountOccurrences(readfile, "/") = 0 OrElse readfile.IndexOf("*") < readfile.IndexOf("/")) Then
-                returnstring = ReplaceOperatorWithResult(readfile, "*")
-                readfile = returnstring
-            ElseIf CountOccurrences(readfile, "/") > 0 Then
-                returnstring = ReplaceOperatorWithResult(readfile, "/")
-                readfile = returnstring
+            If expression.IndexOf("%Of") > 0 Then
+                expression = ReplaceOperatorWithResult(expression, "%Of")
+            ElseIf CountOccurrences(expression, "^") > 0 Then
+                expression = ReplaceOperatorWithResult(expression, "^")
+            ElseIf CountOccurrences(expression, "*") > 0 AndAlso (CountOccurrences(expression, "/") = 0 OrElse expression.IndexOf("*") < expression.IndexOf("/")) Then
+                expression = ReplaceOperatorWithResult(expression, "*")
+            ElseIf CountOccurrences(expression, "/") > 0 Then
+                expression = ReplaceOperatorWithResult(expression, "/")
             ' + and - are matched as " + " and " - ", so the sign of "-3" or "1E+20" is no operator.
-            ElseIf readfile.IndexOf(" + ") > 0 AndAlso (readfile.IndexOf(" - ") < 0 OrElse readfile.IndexOf(" + ") < readfile.IndexOf(" - ")) Then
-                returnstring = ReplaceOperatorWithResult(readfile, "+")
-                readfile = returnstring
-            ElseIf readfile.IndexOf(" - ") > 0 Then
-                returnstring = ReplaceOperatorWithResult(readfile, "-")
-                readfile = returnstring
+            ElseIf expression.IndexOf(" + ") > 0 AndAlso (expression.IndexOf(" - ") < 0 OrElse expression.IndexOf(" + ") < expression.IndexOf(" - ")) Then
+                expression = ReplaceOperatorWithResult(expression, "+")
+            ElseIf expression.IndexOf(" - ") > 0 Then
+                expression = ReplaceOperatorWithResult(expression, "-")
             Else
                 Err.Raise(1, , "Unknown operator")
             End If
@@ -235,15 +227,15 @@ Public Class CalculatorForm
     ''' Returns the last index of a one-character token, or 0 when it is absent or eqstring is
     ''' empty, so 0 also stands for "not found".
     ''' </summary>
-    Public Function LastIndexOfToken(ByVal eqstring As String, ByVal scoppos As String) As Integer
+    Public Function LastIndexOfToken(ByVal eqstring As String, ByVal token As String) As Integer
         'eqstring = Equation string
-        'scoppos = the character to look for
+        'token = the character to look for
 
-        Dim tchck As Integer
+        Dim index As Integer
         If eqstring <> "" Then
-            For tchck = 0 To eqstring.Length - 1
-                If eqstring.Substring(tchck, 1) = scoppos Then
-                    LastIndexOfToken = tchck
+            For index = 0 To eqstring.Length - 1
+                If eqstring.Substring(index, 1) = token Then
+                    LastIndexOfToken = index
                 End If
 
             Next
