@@ -29,7 +29,6 @@ Public Class CalculatorForm
 
     Private Sub EqualButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EqualButton.Click
         Try
-            Dim displaysum As String
             Dim spacepos, bracketcount As Integer
             Dim startingstring, answer As String
             startingstring = Me.KeyMonitorTextBox.Text
@@ -42,8 +41,7 @@ Public Class CalculatorForm
             End If
             ' A trailing operator, "(", "-" or "." means an unfinished expression, so nothing is
             ' evaluated.
-            displaysum = EndsWithOperator(Me.KeyMonitorTextBox.Text)
-            If displaysum Then
+            If EndsWithOperator(Me.KeyMonitorTextBox.Text) Then
                 Exit Sub
             End If
             ' answer is passed ByRef and comes back reduced to the result text.
@@ -363,8 +361,7 @@ Public Class CalculatorForm
             ' continues from the answer.
             RestoreLastResult(False)
             If Me.KeyMonitorTextBox.Text <> "" Then
-                Dim displaysum As Boolean = EndsWithOperator(Me.KeyMonitorTextBox.Text)
-                If Not displaysum Then
+                If Not EndsWithOperator(Me.KeyMonitorTextBox.Text) Then
                     ' Operators are always written as " op ", the single-space token form that
                     ' ReplaceOperatorWithResult splits on.
                     Me.KeyMonitorTextBox.AppendText(" " & sender.text & " ")
@@ -471,11 +468,9 @@ Public Class CalculatorForm
             RestoreLastResult(False)
 
             If Me.KeyMonitorTextBox.Text <> "" Then
-                Dim displaysum As Boolean
                 Dim question As String = Me.KeyMonitorTextBox.Text
                 Dim answer As String = Me.KeyMonitorTextBox.Text
-                displaysum = EndsWithOperator(answer)
-                If Not displaysum Then
+                If Not EndsWithOperator(answer) Then
                     EvaluateExpression(answer)
                     ' A zero result shows a message and leaves the expression as typed.
                     If answer = 0 Then
@@ -500,11 +495,9 @@ Public Class CalculatorForm
         Try
             RestoreLastResult(False)
             If Me.KeyMonitorTextBox.Text <> "" Then
-                Dim displaysum As Boolean
                 Dim startingstring As String = Me.KeyMonitorTextBox.Text
                 Dim answer As String = Me.KeyMonitorTextBox.Text
-                displaysum = EndsWithOperator(answer)
-                If displaysum = False Then
+                If Not EndsWithOperator(answer) Then
                     ' A single number has no space and passes through unchanged, so "4" then Sqrt
                     ' gives 2.
                     EvaluateExpression(answer)
@@ -533,13 +526,13 @@ Public Class CalculatorForm
     ''' gives False.
     ''' </summary>
     Public Function EndsWithOperator(ByVal input As String) As Boolean
-        Dim datbit As String = Microsoft.VisualBasic.Right(input, 2)
-        Select Case datbit
+        Dim ending As String = Microsoft.VisualBasic.Right(input, 2)
+        Select Case ending
             Case "- ", "+ ", "/ ", "* ", " -", " .", "-.", "f ", "^ "
                 Return True
         End Select
-        datbit = Microsoft.VisualBasic.Right(datbit, 1)
-        Select Case datbit
+        ending = Microsoft.VisualBasic.Right(ending, 1)
+        Select Case ending
             Case "(", "-", "."
                 Return True
         End Select
@@ -559,17 +552,15 @@ Public Class CalculatorForm
         Dim textlen As Integer
         Dim eqlen As Integer
         Dim eqtext As String = Me.KeyMonitorTextBox.Text
-        Dim tppos As Integer = LastIndexOfToken(eqtext, " ")
+        Dim spacepos As Integer = LastIndexOfToken(eqtext, " ")
         textlen = Len(Me.KeyMonitorTextBox.Text)
         eqlen = Len(Me.DisplayTextBox.Text)
-        Dim Firstpbracket As Integer
         Dim ssubstr As String
-        Dim FirstpbracketNegIndex As Integer
+        Dim bracketpos As Integer
         ' No space means the whole expression is one number; when it holds a bracket the sign goes
         ' just inside "(", so "(3" becomes "(-3" and back.
-        If tppos = 0 Then
+        If spacepos = 0 Then
             If CountOccurrences(eqtext, "(") > 0 Then
-                Firstpbracket = eqtext.IndexOf("(")
                 If eqtext.Length >= 2 AndAlso eqtext.Substring(0, 2) = "(-" Then
                     eqtext = "(" & Microsoft.VisualBasic.Right(eqtext, eqtext.Length - 2)
                 Else
@@ -582,18 +573,18 @@ Public Class CalculatorForm
             End If
         Else
             ' Otherwise only the token after the last space is toggled: "5 + 3" becomes "5 + -3".
-            ssubstr = eqtext.Substring(tppos + 1, textlen - tppos - 1)
+            ssubstr = eqtext.Substring(spacepos + 1, textlen - spacepos - 1)
             If CountOccurrences(ssubstr, "(") > 0 Then
-                FirstpbracketNegIndex = ssubstr.IndexOf("(")
-                If ssubstr.Length > FirstpbracketNegIndex + 1 AndAlso ssubstr.Substring(FirstpbracketNegIndex + 1, 1) = "-" Then
-                    eqtext = Microsoft.VisualBasic.Left(eqtext, tppos + 1) & "(" & ssubstr.Substring(FirstpbracketNegIndex + 2, (ssubstr.Length - (FirstpbracketNegIndex + 2)))
+                bracketpos = ssubstr.IndexOf("(")
+                If ssubstr.Length > bracketpos + 1 AndAlso ssubstr.Substring(bracketpos + 1, 1) = "-" Then
+                    eqtext = Microsoft.VisualBasic.Left(eqtext, spacepos + 1) & "(" & ssubstr.Substring(bracketpos + 2, (ssubstr.Length - (bracketpos + 2)))
                 Else
-                    eqtext = Microsoft.VisualBasic.Left(eqtext, tppos + 1) & "(-" & ssubstr.Substring(FirstpbracketNegIndex + 1, (ssubstr.Length - (FirstpbracketNegIndex + 1)))
+                    eqtext = Microsoft.VisualBasic.Left(eqtext, spacepos + 1) & "(-" & ssubstr.Substring(bracketpos + 1, (ssubstr.Length - (bracketpos + 1)))
                 End If
             ElseIf Microsoft.VisualBasic.Left(ssubstr, 1) = "-" Then
-                eqtext = Microsoft.VisualBasic.Left(eqtext, tppos + 1) & Microsoft.VisualBasic.Right(ssubstr, ssubstr.Length - 1)
+                eqtext = Microsoft.VisualBasic.Left(eqtext, spacepos + 1) & Microsoft.VisualBasic.Right(ssubstr, ssubstr.Length - 1)
             Else
-                eqtext = Microsoft.VisualBasic.Left(eqtext, tppos + 1) & "-" & ssubstr
+                eqtext = Microsoft.VisualBasic.Left(eqtext, spacepos + 1) & "-" & ssubstr
             End If
 
         End If
@@ -607,8 +598,7 @@ Public Class CalculatorForm
 
     Private Sub CloseParenButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseParenButton.Click
         Try
-            Dim st As String
-            Dim Price As Boolean
+            Dim bracketed As String
             Dim eqtext As String
             Dim ppos As Integer
             eqtext = Me.KeyMonitorTextBox.Text
@@ -624,13 +614,12 @@ Public Class CalculatorForm
             If ppos + 1 = eqtext.Length Then
                 Exit Sub
             End If
-            st = eqtext.ToString.Substring(ppos + 1, (eqtext.Length - (ppos + 1)))
+            bracketed = eqtext.Substring(ppos + 1, (eqtext.Length - (ppos + 1)))
             ' The bracketed part must hold an operator: "(5" cannot be closed, "(5 + 1" can.
-            If CountOccurrences(st, " ") = 0 Then
+            If CountOccurrences(bracketed, " ") = 0 Then
                 Exit Sub
             End If
-            Price = EndsWithOperator(Me.KeyMonitorTextBox.Text)
-            If Price = True Then
+            If EndsWithOperator(Me.KeyMonitorTextBox.Text) Then
                 Exit Sub
             End If
             Me.KeyMonitorTextBox.AppendText(sender.text)
@@ -769,8 +758,7 @@ Public Class CalculatorForm
 
     Public Sub AppendPercentOf()
         Try
-            Dim space As Boolean = EndsWithOperator(Me.KeyMonitorTextBox.Text)
-            If Not space AndAlso Me.KeyMonitorTextBox.Text <> "" Then
+            If Not EndsWithOperator(Me.KeyMonitorTextBox.Text) AndAlso Me.KeyMonitorTextBox.Text <> "" Then
                 Me.DisplayTextBox.AppendText(" %Of ")
                 Me.KeyMonitorTextBox.AppendText(" %Of ")
             End If
@@ -911,8 +899,7 @@ Public Class CalculatorForm
         If Not KeyMonitorTextBox.Text = "" Then
             ' % is only added after an expression that holds an operator and does not end in one.
             If KeyMonitorTextBox.Text.IndexOf(" ") > 0 Then
-                Dim check As Boolean = EndsWithOperator(Me.KeyMonitorTextBox.Text)
-                If check = False Then
+                If Not EndsWithOperator(Me.KeyMonitorTextBox.Text) Then
                     Me.KeyMonitorTextBox.Text = Me.KeyMonitorTextBox.Text + " " & sender.text
                     Me.DisplayTextBox.Text = Me.DisplayTextBox.Text + " " & sender.text
                 End If
@@ -922,19 +909,19 @@ Public Class CalculatorForm
     End Sub
 
     Public Sub PasteFromClipboard()
-        Dim campare As System.Windows.Forms.IDataObject
-        Dim campare2, dr As Integer
-        campare = Clipboard.GetDataObject()
-        campare2 = Me.DisplayTextBox.Text.Length
-        dr = Me.KeyMonitorTextBox.Text.Length
-        With campare
+        Dim clipboarddata As System.Windows.Forms.IDataObject
+        Dim displaylen, textlen As Integer
+        clipboarddata = Clipboard.GetDataObject()
+        displaylen = Me.DisplayTextBox.Text.Length
+        textlen = Me.KeyMonitorTextBox.Text.Length
+        With clipboarddata
             If .GetDataPresent(DataFormats.Text) Then
                 If Me.KeyMonitorTextBox.Text = "" Then
                     Me.KeyMonitorTextBox.Text = CStr(.GetData(DataFormats.Text))
                     Me.DisplayTextBox.Text = Me.DisplayTextBox.Text & CStr(.GetData(DataFormats.Text))
                 Else
                     Me.KeyMonitorTextBox.Text = Me.KeyMonitorTextBox.Text & CStr(.GetData(DataFormats.Text))
-                    Me.DisplayTextBox.Text = Microsoft.VisualBasic.Left(Me.DisplayTextBox.Text, campare2 - dr) & Me.KeyMonitorTextBox.Text
+                    Me.DisplayTextBox.Text = Microsoft.VisualBasic.Left(Me.DisplayTextBox.Text, displaylen - textlen) & Me.KeyMonitorTextBox.Text
                 End If
             End If
         End With
