@@ -864,34 +864,24 @@ Public Class CalculatorForm
         Dim OptionsSet As New IniSettings
         If OptionsSet.ContainsSetting("TopMost") Then Me.TopMost = True
         If OptionsSet.ContainsSetting("Backgroundcolor:") Then
-            Dim MyBrush As System.Drawing.Color
-            MyBrush = New System.Drawing.Color
-            MyBrush = OptionsSet.ReadColor("Backgroundcolor:")
-            Me.DisplayTextBox.BackColor = MyBrush
+            Me.DisplayTextBox.BackColor = OptionsSet.ReadColor("Backgroundcolor:")
         End If
         If OptionsSet.ContainsSetting("Textcolor:") Then
-            Dim MyBrush As System.Drawing.Color
-            MyBrush = New System.Drawing.Color
-            MyBrush = OptionsSet.ReadColor("Textcolor:")
-            Me.DisplayTextBox.ForeColor = MyBrush
+            Me.DisplayTextBox.ForeColor = OptionsSet.ReadColor("Textcolor:")
         End If
         If OptionsSet.ContainsSetting("TrayIcon") Then Me.TrayIcon.Visible = True
         If OptionsSet.ContainsSetting("Font:") Then
             Dim Fonttype As String = ""
-            Dim NewFont As Object
             Dim Fontsize As String = ""
             OptionsSet.ReadFont(Fonttype, Fontsize)
             ' CInt rounds the stored size to a whole point size; a non-numeric size throws here.
-            NewFont = New Font(Fonttype, CInt(Fontsize), Me.DisplayTextBox.Font.Style, GraphicsUnit.Point, CType(0, Byte))
-            Me.DisplayTextBox.Font = NewFont
+            Me.DisplayTextBox.Font = New Font(Fonttype, CInt(Fontsize), Me.DisplayTextBox.Font.Style, GraphicsUnit.Point, CType(0, Byte))
         End If
         If OptionsSet.ContainsSetting("Fontstyle:") Then
-            Dim NewFont As Object
             Dim FontStyle As String = ""
             OptionsSet.ReadFontStyle(FontStyle)
             ' The stored style is an integer cast to FontStyle flags.
-            NewFont = New Font(Me.DisplayTextBox.Font.Name, Me.DisplayTextBox.Font.Size, CType(CInt(FontStyle), System.Drawing.FontStyle), GraphicsUnit.Point, CType(0, Byte))
-            Me.DisplayTextBox.Font = NewFont
+            Me.DisplayTextBox.Font = New Font(Me.DisplayTextBox.Font.Name, Me.DisplayTextBox.Font.Size, CType(CInt(FontStyle), System.Drawing.FontStyle), GraphicsUnit.Point, CType(0, Byte))
         End If
     End Sub
 
