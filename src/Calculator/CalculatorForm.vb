@@ -18,12 +18,8 @@ Public Class CalculatorForm
     ''' Path of the last Save As; once set, Save writes there without asking.
     ''' </summary>
     Dim file As String
-    ''' <summary>
-    ''' SC_MINIMIZED and SC_RESTORE hold the same value, so the second test in WndProc matches both.
-    ''' </summary>
     Const WM_SYSCOMMAND As Integer = 274
     Const SC_MINIMIZE As Integer = 61472
-    Const SC_MINIMIZED As Integer = 61728
     Const SC_RESTORE As Integer = 61728
     Const SC_RESTORED As Integer = 131072
 
@@ -797,8 +793,8 @@ Public Class CalculatorForm
     End Sub
 
     ''' <summary>
-    ''' A minimize command, or one carrying the SC_MINIMIZED value, goes to showhide and never
-    ''' reaches MyBase.WndProc, so the default minimize does not run.
+    ''' A minimize or restore command goes to showhide and never reaches MyBase.WndProc, so the
+    ''' default minimize does not run.
     ''' </summary>
     Protected Overrides Sub WndProc(ByRef e As System.Windows.Forms.Message)
         If e.Msg = WM_SYSCOMMAND Then
@@ -809,7 +805,7 @@ Public Class CalculatorForm
         End If
 
         If e.Msg = WM_SYSCOMMAND Then
-            If e.WParam.ToInt32 = SC_MINIMIZED Then
+            If e.WParam.ToInt32 = SC_RESTORE Then
                 showhide()
                 Exit Sub
             End If
