@@ -72,7 +72,7 @@ Partial Class CalculatorForm
         Me.OpenParenButton = New System.Windows.Forms.Button
         Me.CloseParenButton = New System.Windows.Forms.Button
         Me.PercentButton = New System.Windows.Forms.Button
-        Me.LogoPictureBox = New System.Windows.Forms.PictureBox
+        Me.BackspacePictureBox = New System.Windows.Forms.PictureBox
         Me.SaveDialog = New System.Windows.Forms.SaveFileDialog
         Me.TrayIcon = New System.Windows.Forms.NotifyIcon(Me.components)
         Me.TrayContextMenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
@@ -86,7 +86,7 @@ Partial Class CalculatorForm
         Me.DisplayTextBox = New System.Windows.Forms.RichTextBox
         Me.TextDisplayContextMenu.SuspendLayout()
         Me.MainMenu.SuspendLayout()
-        CType(Me.LogoPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BackspacePictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.TrayContextMenu.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -500,16 +500,16 @@ Partial Class CalculatorForm
         Me.PercentButton.UseVisualStyleBackColor = True
         Me.PercentButton.Visible = False
         '
-        'LogoPictureBox
+        'BackspacePictureBox
         '
-        Me.LogoPictureBox.Anchor = System.Windows.Forms.AnchorStyles.Bottom
-        Me.LogoPictureBox.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
-        Me.LogoPictureBox.Location = New System.Drawing.Point(210, 147)
-        Me.LogoPictureBox.Name = "PictureBox1"
-        Me.LogoPictureBox.Size = New System.Drawing.Size(35, 23)
-        Me.LogoPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.LogoPictureBox.TabIndex = 59
-        Me.LogoPictureBox.TabStop = False
+        Me.BackspacePictureBox.Anchor = System.Windows.Forms.AnchorStyles.Bottom
+        Me.BackspacePictureBox.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
+        Me.BackspacePictureBox.Location = New System.Drawing.Point(210, 147)
+        Me.BackspacePictureBox.Name = "PictureBox1"
+        Me.BackspacePictureBox.Size = New System.Drawing.Size(35, 23)
+        Me.BackspacePictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.BackspacePictureBox.TabIndex = 59
+        Me.BackspacePictureBox.TabStop = False
         '
         'SaveDialog
         '
@@ -608,7 +608,7 @@ Partial Class CalculatorForm
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(247, 229)
         Me.Controls.Add(Me.DisplayTextBox)
-        Me.Controls.Add(Me.LogoPictureBox)
+        Me.Controls.Add(Me.BackspacePictureBox)
         Me.Controls.Add(Me.PercentButton)
         Me.Controls.Add(Me.CloseParenButton)
         Me.Controls.Add(Me.OpenParenButton)
@@ -645,7 +645,7 @@ Partial Class CalculatorForm
         Me.TextDisplayContextMenu.ResumeLayout(False)
         Me.MainMenu.ResumeLayout(False)
         Me.MainMenu.PerformLayout()
-        CType(Me.LogoPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BackspacePictureBox, System.ComponentModel.ISupportInitialize).EndInit()
         Me.TrayContextMenu.ResumeLayout(False)
         Me.ResumeLayout(False)
         Me.PerformLayout()
@@ -707,7 +707,7 @@ Partial Class CalculatorForm
     Friend WithEvents SpareSeparator5 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents SpareMenuItem28 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PercentButton As System.Windows.Forms.Button
-    Friend WithEvents LogoPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents BackspacePictureBox As System.Windows.Forms.PictureBox
     Friend WithEvents TextDisplayContextMenu As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents CopyContextMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PasteContextMenuItem As System.Windows.Forms.ToolStripMenuItem

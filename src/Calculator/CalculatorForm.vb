@@ -382,7 +382,7 @@ Public Class CalculatorForm
         ScrollDisplayToEnd()
     End Sub
 
-    Private Sub LogoPictureBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogoPictureBox.Click
+    Private Sub BackspacePictureBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackspacePictureBox.Click
         Backspace()
         ScrollDisplayToEnd()
     End Sub
