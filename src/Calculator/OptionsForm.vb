@@ -51,7 +51,7 @@ Public Class OptionsForm
     ''' One entry per line; the TopMost, MinTray and TrayIcon flags are written only when checked.
     ''' </summary>
     Sub SaveSettings()
-        Dim t As New IniSettings
+        Dim OptionsSet As New IniSettings
         Dim str As String = ""
         If KeepOnTopCheck.CheckState = CheckState.Checked Then
             str = str & "TopMost" & vbCrLf
@@ -67,18 +67,18 @@ Public Class OptionsForm
         str = str & "Font:" & CalculatorForm.DisplayTextBox.Font.ToString & vbCrLf
         ' Last entry, written without a trailing line break.
         str = str & "Fontstyle:" & CalculatorForm.DisplayTextBox.Font.Style
-        t.WriteSettings(str)
+        OptionsSet.WriteSettings(str)
     End Sub
     ''' <summary>
     ''' Keep-on-top and tray icon are read from the main window's live state, but minimize-to-tray
     ''' comes from the settings file.
     ''' </summary>
     Sub LoadSettings()
-        Dim t As New IniSettings
+        Dim OptionsSet As New IniSettings
         If CalculatorForm.TopMost = True Then
             KeepOnTopCheck.CheckState = CheckState.Checked
         End If
-        If t.ContainsSetting("MinTray") = True Then
+        If OptionsSet.ContainsSetting("MinTray") = True Then
             MinimizeToTrayCheck.CheckState = CheckState.Checked
         End If
         If CalculatorForm.TrayIcon.Visible = True Then
@@ -86,7 +86,7 @@ Public Class OptionsForm
         End If
         TextColorSwatch.BackColor = CalculatorForm.DisplayTextBox.ForeColor
         BackColorSwatch.BackColor = CalculatorForm.DisplayTextBox.BackColor
-        FontLabel.Text = "Font: " & CalculatorForm.DisplayTextBox.Font.Name.ToString
+        FontLabel.Text = "Font: " & CalculatorForm.DisplayTextBox.Font.Name
     End Sub
 
     Private Sub BackColorSwatch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BackColorSwatch.Click
@@ -107,7 +107,7 @@ Public Class OptionsForm
         FontDialog.Font = CalculatorForm.DisplayTextBox.Font
         FontDialog.ShowDialog()
         selfont = FontDialog.Font
-        FontLabel.Text = "Font: " & FontDialog.Font.Name.ToString
+        FontLabel.Text = "Font: " & FontDialog.Font.Name
     End Sub
 
     ''' <summary>
@@ -117,7 +117,7 @@ Public Class OptionsForm
         Dim defaultFont As New System.Drawing.Font("Microsoft Sans Serif", 8.25, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         CalculatorForm.DisplayTextBox.Font = defaultFont
         selfont = Nothing
-        FontLabel.Text = "Font: " & CalculatorForm.DisplayTextBox.Font.Name.ToString
+        FontLabel.Text = "Font: " & CalculatorForm.DisplayTextBox.Font.Name
     End Sub
 
     Private Sub DefaultColorsButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DefaultColorsButton.Click
@@ -128,9 +128,9 @@ Public Class OptionsForm
     End Sub
 
     Private Sub DefaultSizeButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DefaultSizeButton.Click
-        ' Sets the main window to 255 wide by 263 high; the strings are converted to Integer.
-        CalculatorForm.Height = "263"
-        CalculatorForm.Width = "255"
+        ' Sets the main window to 255 wide by 263 high.
+        CalculatorForm.Height = 263
+        CalculatorForm.Width = 255
     End Sub
 
     Private Sub CenterScreenButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CenterScreenButton.Click
