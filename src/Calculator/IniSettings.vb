@@ -47,10 +47,11 @@ Public Class IniSettings
             color = main.Substring(startindexcolor, endindexcolor - startindexcolor)
             If color.IndexOf("=") >= 0 Then
                 ' Each channel is the number after "=" in its comma-separated part, of any length.
-                Dim Alpha As Integer = CInt(color.Split(","c)(0).Split("="c)(1))
-                Dim Red As Integer = CInt(color.Split(","c)(1).Split("="c)(1))
-                Dim Green As Integer = CInt(color.Split(","c)(2).Split("="c)(1))
-                Dim Blue As Integer = CInt(color.Split(","c)(3).Split("="c)(1))
+                Dim channels As String() = color.Split(","c)
+                Dim Alpha As Integer = CInt(channels(0).Split("="c)(1))
+                Dim Red As Integer = CInt(channels(1).Split("="c)(1))
+                Dim Green As Integer = CInt(channels(2).Split("="c)(1))
+                Dim Blue As Integer = CInt(channels(3).Split("="c)(1))
 
                 Return System.Drawing.Color.FromArgb(Alpha, Red, Green, Blue)
             End If
